@@ -62,11 +62,10 @@ Public Class EEPROMManager
         'remove any spaces from the string
         Dim ConvMessage As String
 
-        ' The parity test counts spaces too. ByteToHex output such as "0A FF " has 6 characters
-        ' and passes. Odd-length input yields two zero bytes instead of throwing.
-        If (msg.Length Mod 2 = 0) Then
-            ConvMessage = msg
-            ConvMessage = msg.Replace(" ", "")
+        ' Spaces are removed before the parity test, so "0A FF" and ByteToHex output such as
+        ' "01 02 03 " pass. Odd-length input yields two zero bytes instead of throwing.
+        ConvMessage = msg.Replace(" ", "")
+        If (ConvMessage.Length Mod 2 = 0) Then
             'create a byte array the length of the
             'divided by 2 (Hex is 2 characters in length)
             Dim comBuffer(ConvMessage.Length / 2 - 1) As Byte
