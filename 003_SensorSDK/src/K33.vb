@@ -321,6 +321,13 @@ Public Class K33
             Me.led_type.SelectedIndex = foo.SInput
             Me.led_high.Text = foo.HighCO2
             Me.led_low.Text = foo.LowCO2
+            ' RH, Temp and MR limits are kept in hundredths, as Button5_Click sends them.
+            If foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.RH _
+                   Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.Temp _
+                    Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.MixingRatio Then
+                Me.led_high.Text = foo.HighCO2 / 100
+                Me.led_low.Text = foo.LowCO2 / 100
+            End If
         Catch ex As Exception
         End Try
 
