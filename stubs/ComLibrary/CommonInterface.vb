@@ -43,7 +43,7 @@ Public Class CommonInterface
         End SyncLock
     End Function
 
-    ''' <summary>The EEPROM and RAM from the file's rows, or Nothing where no file can be read.</summary>
+    ''' <summary>The EEPROM and RAM from the file's rows, or Nothing where the file can't be read.</summary>
     Private Function Load() As Byte()()
         Dim memory As Byte()() = {New Byte() {}, New Byte() {}}
         Try
@@ -57,7 +57,7 @@ Public Class CommonInterface
                     memory(space)(address + i - 2) = Convert.ToByte(parts(i), 16)
                 Next
             Next
-        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is ArgumentException
+        Catch ex As Exception
             Return Nothing
         End Try
         Return memory
