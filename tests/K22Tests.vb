@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports ComLibrary
-Imports SensorInterfaceLibrary
 Imports SensorSDK
 Imports ZedGraph
 
@@ -103,12 +102,6 @@ Public Class K22Tests
 
     <Fact>
     Public Sub DisconnectStopsTheSensorAndEndsTheProgram()
-        RunUi(Sub()
-                  Dim image As String = SensorImage("K22.txt")
-                  Dim console As K22 = OpenConsole(Of K22)(image)
-                  Dim sensor As ThreadDispatcher = SensorSDK.My.MyProject.Forms.Start.InterfaceScreen.ThreadedSensor
-                  console.btn_disconnect.PerformClick()
-                  AssertEnded(sensor, image)
-              End Sub)
+        RunUi(Sub() DisconnectEnds(Of K22)(SensorImage("K22.txt")))
     End Sub
 End Class

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports ComLibrary.CommonInterface
-Imports SensorInterfaceLibrary
 Imports SensorSDK
 
 Public Class K33Tests
@@ -228,12 +227,6 @@ Public Class K33Tests
 
     <Fact>
     Public Sub DisconnectStopsTheSensorAndEndsTheProgram()
-        RunUi(Sub()
-                  Dim image As String = SensorImage("K33.txt")
-                  Dim console As K33 = OpenConsole(Of K33)(image)
-                  Dim sensor As ThreadDispatcher = SensorSDK.My.MyProject.Forms.Start.InterfaceScreen.ThreadedSensor
-                  console.btn_disconnect.PerformClick()
-                  AssertEnded(sensor, image)
-              End Sub)
+        RunUi(Sub() DisconnectEnds(Of K33)(SensorImage("K33.txt")))
     End Sub
 End Class

@@ -70,6 +70,14 @@ Friend Module Ui
         Return console
     End Function
 
+    ''' <summary>Disconnect, in SensorSDK's console on the image, ends the program.</summary>
+    Sub DisconnectEnds(Of T As Form)(ByVal image As String)
+        Dim console As T = OpenConsole(Of T)(image)
+        Dim sensor As ThreadDispatcher = SensorSDK.My.MyProject.Forms.Start.InterfaceScreen.ThreadedSensor
+        CType(console.Controls.Find("btn_disconnect", True)(0), Button).PerformClick()
+        AssertEnded(sensor, image)
+    End Sub
+
     ''' <summary>The program has ended, and its sensor runs no more jobs.</summary>
     Sub AssertEnded(ByVal sensor As ThreadDispatcher, ByVal image As String)
         Assert.Empty(Application.OpenForms)
