@@ -1,10 +1,11 @@
+' Stand-in for ComLibrary's serial link to a sensor, over the sensor's memory file.
 Imports System.IO
 
 ''' <summary>
-''' Stand-in for ComLibrary's serial link to a sensor. The sensor itself is not rebuilt: its
-''' stand-in is its memory, a text file of hex rows ("EEPROM 0010: 0A FF ...", "RAM 0000: ...")
-''' whose path is the port. Each GetData reads the file and each SendData writes it whole, so
-''' another program sees the change. The memory map is in stubs/README.md.
+''' The sensor itself is not rebuilt: its stand-in is its memory, a text file of hex rows
+''' ("EEPROM 0010: 0A FF ...", "RAM 0000: ...") whose path is the port. Each GetData reads the
+''' file and each SendData writes it whole, so another program sees the change. The memory map
+''' is in stubs/README.md.
 ''' </summary>
 Public Class CommonInterface
     Public Enum Location

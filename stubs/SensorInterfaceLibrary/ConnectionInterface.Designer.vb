@@ -1,3 +1,4 @@
+' Stand-in for SensorInterfaceLibrary's connection dialog: its port box and Connect button.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ConnectionInterface
     Inherits System.Windows.Forms.Form

@@ -1,9 +1,9 @@
+' Stand-in for SensorInterfaceLibrary's connection dialog.
 Imports ComLibrary
 
 ''' <summary>
-''' Stand-in for SensorInterfaceLibrary's connection dialog. The port is the path of a sensor
-''' image (see stubs/README.md). Connect opens it, starts a ThreadDispatcher, raises
-''' ConnectionClicked and hides the dialog.
+''' The port is the path of a sensor image (see stubs/README.md). Connect opens it, starts a
+''' ThreadDispatcher, raises ConnectionClicked and hides the dialog.
 ''' </summary>
 Public Class ConnectionInterface
     Public Event ConnectionClicked(ByVal ThreadedSensor As ThreadDispatcher)

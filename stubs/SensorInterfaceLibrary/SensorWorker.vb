@@ -1,12 +1,12 @@
+' Stand-in for SensorInterfaceLibrary's SensorWorker, which does the sensor's jobs.
 Imports System.IO
 Imports ComLibrary
 Imports ComLibrary.CommonInterface
 
 ''' <summary>
-''' Stand-in for SensorInterfaceLibrary's SensorWorker. Each public Sub is a job that the
-''' ThreadDispatcher runs by its name; every value is read from, and every setting written to,
-''' the sensor's memory through the CommonInterface (map in stubs/README.md). A failed access
-''' throws, and the dispatcher reports it as a TaskFailure.
+''' Each public Sub is a job that the ThreadDispatcher runs by its name; every value is read
+''' from, and every setting written to, the sensor's memory through the CommonInterface (map in
+''' stubs/README.md). A failed access throws, and the dispatcher reports it as a TaskFailure.
 ''' </summary>
 Public Class SensorWorker
     Implements IK33

@@ -1,10 +1,10 @@
+' Stand-in for SensorInterfaceLibrary's ThreadDispatcher, which runs the sensor's jobs.
 Imports System.Threading
 Imports ComLibrary
 
 ''' <summary>
-''' Stand-in for SensorInterfaceLibrary's ThreadDispatcher. Its own thread (the TaskListener)
-''' runs the queued jobs in order on the SensorWorker and, while the queue is empty, a "Poll"
-''' job every two seconds.
+''' Its own thread (the TaskListener) runs the queued jobs in order on the SensorWorker and,
+''' while the queue is empty, a "Poll" job every two seconds.
 ''' </summary>
 Public Class ThreadDispatcher
     Public Enum SensorType
