@@ -52,6 +52,11 @@ Public Class AdvancedDebugToolsTests
                   For block As Integer = 0 To 33
                       Assert.Equal(Hex(Memory(image, Location.EEPROM, block * 16, 16)), lines(block))
                   Next
+                  File.Delete(image)
+                  Dim again As New Dialog("Save", backup & ".2")
+                  Dim refusal As New Dialog("OK")
+                  manager.btn_save.PerformClick()
+                  Assert.Equal("Error. The sensor does not answer. The backup is incomplete.", refusal.Said)
               End Sub)
     End Sub
 

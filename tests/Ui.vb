@@ -25,8 +25,9 @@ Friend Module Ui
                                      End Try
                                  End Sub)
         thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
         thread.Start()
-        thread.Join()
+        If Not thread.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The program hangs.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -106,8 +107,8 @@ Friend Module Ui
 End Module
 
 ''' <summary>
-''' Answers the next modal dialog from a timer: types the text given into its text box, if any,
-''' and clicks the button named. Said is what it showed: a message box's message, else the text
+''' Answers the next modal dialog that has the button named, from a timer: types the text given
+''' into its text box, if any, and clicks the button. Said is what it showed: a message box's message, else the text
 ''' its box held.
 ''' </summary>
 Friend Class Dialog
@@ -124,7 +125,7 @@ Friend Class Dialog
 
     Private Sub Answer() Handles timer.Tick
         Dim shown As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(form) form.Modal)
-        If shown Is Nothing Then Exit Sub
+        If shown Is Nothing OrElse Not shown.Controls.OfType(Of Button).Any(Function(b) b.Text = button) Then Exit Sub
         timer.Stop()
         Dim message As Reflection.FieldInfo = shown.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim box As Control = shown.Controls.Cast(Of Control).FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse (c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList))

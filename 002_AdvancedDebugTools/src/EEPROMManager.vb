@@ -5,6 +5,8 @@ Imports ComLibrary
 
 Public Class EEPROMManager
 
+    Private Const MaxTries As Integer = 10
+
     ''' <summary>
     ''' Writes one hex line per read. The full dump is 34 blocks at 0, 16 … 528. With CheckBox1
     ''' checked, it writes the 2 bytes at address 6, then blocks at 80, 96, 112 and 128.
@@ -23,39 +25,50 @@ Public Class EEPROMManager
         'Open the file
         Dim sr As New StreamWriter(SaveFileDialog1.FileName)
         Dim ptr As Integer = 0
-
-        If (CheckBox1.Checked = True) Then
-            Dim ResponseCfg As Response = New Response(Response.ECode.Timeout, Nothing)
-            ' Each read repeats until it returns Success, and no count limits the retries, so this
-            ' handler waits as long as the sensor keeps failing.
-            While ResponseCfg.Code <> Response.ECode.Success
-                ResponseCfg = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(6, CommonInterface.Location.EEPROM, 2)
-            End While
-            sr.WriteLine(ByteToHex(ResponseCfg.Bytes))
-            ptr = 80
-            For ptr = 80 To 128 Step 16
-                Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
-                While response.Code <> Response.ECode.Success
-                    If ptr = 128 Then
-                        response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(ptr, CommonInterface.Location.EEPROM, 14)
-                    Else
-                        response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(ptr, CommonInterface.Location.EEPROM, 0)
-                    End If
+        Try
+            If (CheckBox1.Checked = True) Then
+                Dim ResponseCfg As Response = New Response(Response.ECode.Timeout, Nothing)
+                Dim tries As Integer = 0
+                ' Each read is tried MaxTries times at most; then the backup stops and says so.
+                While ResponseCfg.Code <> Response.ECode.Success
+                    If tries = MaxTries Then Throw New TimeoutException("The sensor does not answer.")
+                    tries += 1
+                    ResponseCfg = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(6, CommonInterface.Location.EEPROM, 2)
                 End While
-                sr.WriteLine(ByteToHex(response.Bytes))
-            Next
-        Else
-            For Ptr = 0 To 528 Step 16
-                'Read it values
-                Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
-                While response.Code <> Response.ECode.Success
-                    response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(Ptr, CommonInterface.Location.EEPROM, 0)
-                End While
-                sr.WriteLine(ByteToHex(response.Bytes))
-            Next
-        End If
-
-        sr.Close()
+                sr.WriteLine(ByteToHex(ResponseCfg.Bytes))
+                ptr = 80
+                For ptr = 80 To 128 Step 16
+                    Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
+                    tries = 0
+                    While response.Code <> Response.ECode.Success
+                        If tries = MaxTries Then Throw New TimeoutException("The sensor does not answer.")
+                        tries += 1
+                        If ptr = 128 Then
+                            response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(ptr, CommonInterface.Location.EEPROM, 14)
+                        Else
+                            response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(ptr, CommonInterface.Location.EEPROM, 0)
+                        End If
+                    End While
+                    sr.WriteLine(ByteToHex(response.Bytes))
+                Next
+            Else
+                For Ptr = 0 To 528 Step 16
+                    'Read it values
+                    Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
+                    Dim tries As Integer = 0
+                    While response.Code <> Response.ECode.Success
+                        If tries = MaxTries Then Throw New TimeoutException("The sensor does not answer.")
+                        tries += 1
+                        response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(Ptr, CommonInterface.Location.EEPROM, 0)
+                    End While
+                    sr.WriteLine(ByteToHex(response.Bytes))
+                Next
+            End If
+        Catch ex As TimeoutException
+            MsgBox("Error. " & ex.Message & " The backup is incomplete.")
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
     Public Function HexToByte(ByVal msg As String) As Byte()
@@ -116,25 +129,24 @@ Public Class EEPROMManager
         End If
 
         'Open the file
-        Dim sr As New StreamReader(OpenFileDialog1.FileName)
-        Dim ptr As Integer = 0
+        Using sr As New StreamReader(OpenFileDialog1.FileName)
+            Dim ptr As Integer = 0
 
-        'if eSense outputs only skip the first part. 
-        If (CheckBox1.Checked = False) Then
-            While sr.Peek <> -1
-                My.Forms.Start.InterfaceScreen.ActualInterface.SendData(ptr, CommonInterface.Location.EEPROM, HexToByte(sr.ReadLine))
-                ptr = ptr + 16
-            End While
-        Else
-            My.Forms.Start.InterfaceScreen.ActualInterface.SendData(6, CommonInterface.Location.EEPROM, HexToByte(sr.ReadLine))
-            ptr = 80
-            While sr.Peek <> -1
-                My.Forms.Start.InterfaceScreen.ActualInterface.SendData(ptr, CommonInterface.Location.EEPROM, HexToByte(sr.ReadLine))
-                ptr = ptr + 16
-            End While
-        End If
-
-        sr.Close()
+            'if eSense outputs only skip the first part. 
+            If (CheckBox1.Checked = False) Then
+                While sr.Peek <> -1
+                    My.Forms.Start.InterfaceScreen.ActualInterface.SendData(ptr, CommonInterface.Location.EEPROM, HexToByte(sr.ReadLine))
+                    ptr = ptr + 16
+                End While
+            ElseIf sr.Peek <> -1 Then
+                My.Forms.Start.InterfaceScreen.ActualInterface.SendData(6, CommonInterface.Location.EEPROM, HexToByte(sr.ReadLine))
+                ptr = 80
+                While sr.Peek <> -1
+                    My.Forms.Start.InterfaceScreen.ActualInterface.SendData(ptr, CommonInterface.Location.EEPROM, HexToByte(sr.ReadLine))
+                    ptr = ptr + 16
+                End While
+            End If
+        End Using
 
     End Sub
 
