@@ -89,9 +89,9 @@ Public Class K33Tests
                   Dim console As K33 = OpenK33(image, Function(k33) k33.TabPage2)
                   console.ListBox1.SelectedItem = "LED2"
                   Assert.Equal({"Value < Low Limit - Goes High; Value > High Limit - Goes Low", "Temp", "C", "15", "28"}, {console.led_shape.SelectedItem, console.led_type.SelectedItem, console.units1.Text, console.led_low.Text, console.led_high.Text})
-                  console.led_high.Text = "30"
+                  console.led_high.Text = "30.5"
                   console.Button5.PerformClick()
-                  WaitFor(Function() Memory(image, Location.EEPROM, 102, 6).SequenceEqual({1, 1, &H5, &HDC, &HB, &HB8}))
+                  WaitFor(Function() Memory(image, Location.EEPROM, 102, 6).SequenceEqual({1, 1, &H5, &HDC, &HB, &HEA}))
                   console.ListBox1.SelectedItem = "LED4"
                   Assert.Equal({"Ana1", "mV", "100", "2000"}, {console.led_type.SelectedItem, console.units2.Text, console.led_low.Text, console.led_high.Text})
               End Sub)
@@ -115,13 +115,14 @@ Public Class K33Tests
                   console.txt_log.Text = "10"
                   Assert.Equal("15:00:00", console.txt_est_period.Text)
                   console.log_set.PerformClick()
+                  console.txt_warmup_period.Focus()
                   console.txt_warmup_period.Text = "30"
-                  console.btn_warmup_period.PerformClick()
                   Dim synced As Date = Date.Now.AddSeconds(-1)
                   console.btn_sync.PerformClick()
                   WaitFor(Function() CDate(console.lbl_time.Text) >= synced)
+                  console.btn_warmup_period.PerformClick()
+                  WaitFor(Function() Memory(image, Location.EEPROM, 8, 1)(0) = 30)
                   Assert.Equal({0, 10}, Memory(image, Location.EEPROM, 11, 2))
-                  Assert.Equal(30, Memory(image, Location.EEPROM, 8, 1)(0))
               End Sub)
     End Sub
 
@@ -156,6 +157,10 @@ Public Class K33Tests
                   Dim console As K33 = OpenK33(image, Function(k33) k33.TabPage3)
                   GetLogs(console)
                   console.list_logs.SelectedIndex = 2
+                  Environment.CurrentDirectory = Path.GetDirectoryName(image)
+                  Dim cancel As New Dialog("Cancel")
+                  console.btn_save.PerformClick()
+                  Assert.Empty(Directory.GetFiles(Path.GetDirectoryName(image), "*.csv"))
                   Dim dialog As New Dialog("Save", csv)
                   console.btn_save.PerformClick()
                   Assert.StartsWith("Ser-10330041Time-", dialog.Said)
@@ -197,11 +202,11 @@ Public Class K33Tests
                   Dim image As String = SensorImage("K33.txt")
                   Dim console As K33 = OpenConsole(Of K33)(image)
                   Assert.Equal({"5", "30", "5"}, {console.txt_co2_high.Text, console.txt_temp_high.Text, console.txt_temp_low.Text})
-                  console.txt_co2_high.Text = "2"
-                  console.txt_temp_high.Text = "31"
+                  console.txt_co2_high.Text = "1.5"
+                  console.txt_temp_high.Text = "30.5"
                   console.txt_temp_low.Text = "4"
                   console.alarm_save.PerformClick()
-                  WaitFor(Function() Memory(image, Location.EEPROM, 16, 6).SequenceEqual({&H7, &HD0, &HC, &H1C, &H1, &H90}))
+                  WaitFor(Function() Memory(image, Location.EEPROM, 16, 6).SequenceEqual({&H5, &HDC, &HB, &HEA, &H1, &H90}))
                   console.txt_co2_high.Text = "40"
                   Dim refusal As New Dialog("OK")
                   console.alarm_save.PerformClick()

@@ -75,9 +75,11 @@ Public Class K33
         Me.lbl_time.Text = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).Time
         Me.lbl_analog.Text = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).Analog1
         Me.lbl_batt.Text = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).VBatt
-        Me.txt_warmup_period.Text = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).WarmupPeriod
         ' Refreshes are skipped while the user is typing in the box, so a poll does not overwrite
         ' half-entered text.
+        If Not Me.txt_warmup_period.Focused Then
+            Me.txt_warmup_period.Text = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).WarmupPeriod
+        End If
         If Not Me.txt_abc_val.Focused Then
             Me.txt_abc_val.Text = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).ABC
 
@@ -206,7 +208,9 @@ Public Class K33
             ' SelectedItem is Object, so StartTime and ToCSV are bound at run time. ":" and "/"
             ' are replaced because they are not allowed in file names.
             Me.SaveFileDialog1.FileName = "Ser-" + ThreadedSensor._SensorInterface.Serial + "Time-" + Me.list_logs.SelectedItem.StartTime.ToString.Replace(":", "-").Replace("/", "-") + ".csv"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
             Dim saveLoc As String = Me.SaveFileDialog1.FileName
             Try
                 ' FileMode.Create overwrites any existing file of that name.
@@ -256,10 +260,10 @@ Public Class K33
 
     Private Sub alarm_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alarm_save.Click
         Try
-            ' Fractional entries are rounded to whole units before scaling. CShort overflows above
+            ' Fractional entries keep their decimals through the scaling. CShort overflows above
             ' 32767: a CO2 of 32 gives 32000 and is accepted, but 33 gives 33000 and lands in the
-            ' Catch. Temperatures are sent in hundredths, so 25 becomes 2500.
-            Dim args As Object() = {CShort(CInt(Me.txt_co2_high.Text) * 1000), CShort(CInt(Me.txt_temp_high.Text) * 100), CShort(CInt(Me.txt_temp_low.Text) * 100)}
+            ' Catch. Temperatures are sent in hundredths, so 25.5 becomes 2550.
+            Dim args As Object() = {CShort(CDec(Me.txt_co2_high.Text) * 1000), CShort(CDec(Me.txt_temp_high.Text) * 100), CShort(CDec(Me.txt_temp_low.Text) * 100)}
             Dim foo As New SensorInterfaceLibrary.TaskAttributes("SetAlarms", args)
             ThreadedSensor.AddJob(foo)
         Catch ex As Exception
@@ -341,13 +345,13 @@ Public Class K33
             foo.HighCO2 = CInt(Me.led_high.Text)
             foo.GShape = Me.led_shape.SelectedIndex
             foo.SInput = Me.led_type.SelectedIndex
-            ' RH, Temp and MR limits are sent in hundredths (25 becomes 2500). CO2 and Ana1 are
+            ' RH, Temp and MR limits are sent in hundredths (25.5 becomes 2550). CO2 and Ana1 are
             ' sent as entered.
             If foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.RH _
                    Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.Temp _
                     Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.MixingRatio Then
-                foo.LowCO2 = CInt(Me.led_low.Text) * 100
-                foo.HighCO2 = CInt(led_high.Text) * 100
+                foo.LowCO2 = CInt(CDec(Me.led_low.Text) * 100)
+                foo.HighCO2 = CInt(CDec(led_high.Text) * 100)
             End If
         Catch ex As Exception
             MsgBox("Error. Plese ensure all your values for LED config are within range.")
