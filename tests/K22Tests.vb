@@ -58,11 +58,16 @@ Public Class K22Tests
                   Assert.Equal({"--CO2 Log Begin--", "Elapsed,System,Value(ppm)"}, lines.Take(2))
                   Assert.EndsWith(",780", lines(2))
                   Assert.Equal("Start", console.btn_datalog_start.Text)
+                  console.btn_datalog_start.PerformClick()
+                  WaitForPoll(console)
+                  console.btn_disconnect.PerformClick()
+                  Assert.Equal("--CO2 Log Begin--", File.ReadAllLines(csv)(lines.Length))
+                  Assert.EndsWith(",780", File.ReadAllLines(csv).Last())
               End Sub)
     End Sub
 
     <Fact>
-    Public Sub DataloggingToAUrlPostsTheValue()
+    Public Sub DataloggingToAUrlPostsTheValueWhileTheFormGoesOn()
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim url As String = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
@@ -70,21 +75,28 @@ Public Class K22Tests
         Dim listener As New HttpListener
         listener.Prefixes.Add(url)
         listener.Start()
-        Dim received = Task.Run(Function()
-                                    Dim context As HttpListenerContext = listener.GetContext()
-                                    Dim body As String = New StreamReader(context.Request.InputStream).ReadToEnd()
-                                    context.Response.Close()
-                                    Return body
-                                End Function)
+        Dim body As String = Nothing
+        Dim answer As New Threading.ManualResetEventSlim
+        Dim server = Task.Run(Sub()
+                                  Dim context As HttpListenerContext = listener.GetContext()
+                                  body = New StreamReader(context.Request.InputStream).ReadToEnd()
+                                  answer.Wait()
+                                  context.Response.Close()
+                              End Sub)
         RunUi(Sub()
                   Dim console As K22 = OpenConsole(Of K22)(SensorImage("K22.txt"))
                   console.TabControl1.SelectedTab = console.TabPage6
                   console.txt_url.Text = url
                   console.btn_datalog_start.PerformClick()
-                  WaitFor(Function() received.IsCompleted)
+                  WaitFor(Function() body IsNot Nothing)
+                  Dim unanswered As Date = Date.Now
+                  WaitForPoll(console)
+                  Assert.InRange(Date.Now - unanswered, TimeSpan.Zero, TimeSpan.FromSeconds(5))
               End Sub)
+        answer.Set()
+        server.Wait()
         listener.Stop()
-        Assert.Equal("val=780", received.Result)
+        Assert.Equal("val=780", body)
     End Sub
 
     <Fact>

@@ -106,7 +106,7 @@ Public Class K22
             Try
                 ' X is seconds since Show. For example, a tick difference of 12500 ms gives 12.5.
                 ' Write errors are ignored so plotting continues.
-                logfile.WriteLine(X & "," & Date.Now & "," & Value)
+                logfile.WriteLine(X.ToString(Globalization.CultureInfo.InvariantCulture) & "," & Date.Now & "," & Value)
             Catch ex As Exception
 
             End Try
@@ -117,7 +117,8 @@ Public Class K22
                     Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
                     ' The body is form-encoded, for example "val=412".
                     Dim put As Byte() = enc.GetBytes("val=" & Value)
-                    Dim reply As Byte() = wClient.UploadData(txt_url.Text, "POST", put)
+                    ' The post runs in the background, so a slow server does not hold up the form.
+                    wClient.UploadDataAsync(New Uri(txt_url.Text), "POST", put)
                 Catch ex As Exception
                 End Try
             End If
@@ -147,8 +148,9 @@ New System.Windows.Forms.SaveFileDialog
         dialog.DefaultExt = ".csv"
         ' Colons and slashes in the date are replaced because they cannot appear in file names.
         dialog.FileName = "Ser-" & ThreadedSensor._SensorInterface.Serial & "Time-" & Date.Now.ToString().Replace(":", "-").Replace("/", "-") & ".csv"
-        dialog.ShowDialog()
-        txt_file_path.Text = dialog.FileName
+        If dialog.ShowDialog() = DialogResult.OK Then
+            txt_file_path.Text = dialog.FileName
+        End If
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_datalog_start.Click
@@ -157,6 +159,8 @@ New System.Windows.Forms.SaveFileDialog
                 ' The file is opened in append mode, so each start adds a new header block to an
                 ' existing file.
                 logfile = New StreamWriter(txt_file_path.Text, True)
+                ' Each line is flushed as written, so none is lost when the program ends.
+                logfile.AutoFlush = True
                 logfile.WriteLine("--CO2 Log Begin--")
                 logfile.WriteLine("Elapsed,System,Value(ppm)")
                 writelog = True
