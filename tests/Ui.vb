@@ -108,8 +108,8 @@ End Module
 
 ''' <summary>
 ''' Answers the next modal dialog that has the button named, from a timer: types the text given
-''' into its text box, if any, and clicks the button. Said is what it showed: a message box's message, else the text
-''' its box held.
+''' into its text box, if any, and clicks the button. Said is what it showed: a message box's
+''' message, else the text its box held.
 ''' </summary>
 Friend Class Dialog
     Public Said As String
@@ -125,7 +125,8 @@ Friend Class Dialog
 
     Private Sub Answer() Handles timer.Tick
         Dim shown As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(form) form.Modal)
-        If shown Is Nothing OrElse Not shown.Controls.OfType(Of Button).Any(Function(b) b.Text = button) Then Exit Sub
+        Dim target As Button = shown?.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = button)
+        If target Is Nothing Then Exit Sub
         timer.Stop()
         Dim message As Reflection.FieldInfo = shown.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim box As Control = shown.Controls.Cast(Of Control).FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse (c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList))
@@ -135,6 +136,6 @@ Friend Class Dialog
             Said = box.Text
         End If
         If typed IsNot Nothing Then box.Text = typed
-        shown.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+        target.PerformClick()
     End Sub
 End Class

@@ -31,7 +31,7 @@ Public Class EEPROMManager
                 Dim tries As Integer = 0
                 ' Each read is tried MaxTries times at most; then the backup stops and says so.
                 While ResponseCfg.Code <> Response.ECode.Success
-                    If tries = MaxTries Then Throw New TimeoutException("The sensor does not answer.")
+                    If tries = MaxTries Then Throw New TimeoutException()
                     tries += 1
                     ResponseCfg = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(6, CommonInterface.Location.EEPROM, 2)
                 End While
@@ -41,7 +41,7 @@ Public Class EEPROMManager
                     Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
                     tries = 0
                     While response.Code <> Response.ECode.Success
-                        If tries = MaxTries Then Throw New TimeoutException("The sensor does not answer.")
+                        If tries = MaxTries Then Throw New TimeoutException()
                         tries += 1
                         If ptr = 128 Then
                             response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(ptr, CommonInterface.Location.EEPROM, 14)
@@ -57,7 +57,7 @@ Public Class EEPROMManager
                     Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
                     Dim tries As Integer = 0
                     While response.Code <> Response.ECode.Success
-                        If tries = MaxTries Then Throw New TimeoutException("The sensor does not answer.")
+                        If tries = MaxTries Then Throw New TimeoutException()
                         tries += 1
                         response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(Ptr, CommonInterface.Location.EEPROM, 0)
                     End While
@@ -65,7 +65,7 @@ Public Class EEPROMManager
                 Next
             End If
         Catch ex As TimeoutException
-            MsgBox("Error. " & ex.Message & " The backup is incomplete.")
+            MsgBox("Error. The sensor does not answer. The backup is incomplete.")
         Finally
             sr.Close()
         End Try
