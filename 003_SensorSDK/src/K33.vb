@@ -127,8 +127,8 @@ Public Class K33
             Me.list_logs.Items.Clear()
             Me.btn_save.Enabled = False
             Me.Button1.Enabled = False
-            For Each foo As SensorInterfaceLibrary.Log In DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).Logs
-                Me.list_logs.Items.Add(foo)
+            For Each log As SensorInterfaceLibrary.Log In DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).Logs
+                Me.list_logs.Items.Add(log)
             Next
         End If
     End Sub
@@ -145,12 +145,12 @@ Public Class K33
     Private Sub btn_cal_begin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If radio_air.Checked = True Then
             Dim args As Object() = {"Air"}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
+            ThreadedSensor.AddJob(oTask)
         Else
             Dim args As Object() = {"N2"}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
+            ThreadedSensor.AddJob(oTask)
         End If
 
     End Sub
@@ -160,8 +160,8 @@ Public Class K33
             ' CInt throws on empty or non-numeric text, which the Catch reports. The value is in
             ' hours, and 0 disables ABC.
             Dim args As Object() = {CInt(txt_abc_val.Text)}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("SetABC", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("SetABC", args)
+            ThreadedSensor.AddJob(oTask)
         Catch ex As Exception
             MsgBox("Error. ABC Period is not of the specified length")
         End Try
@@ -169,15 +169,15 @@ Public Class K33
     End Sub
 
     Private Sub btn_sync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sync.Click
-        Dim foo As New SensorInterfaceLibrary.TaskAttributes("SyncTime", Nothing)
-        ThreadedSensor.AddJob(foo)
+        Dim oTask As New SensorInterfaceLibrary.TaskAttributes("SyncTime", Nothing)
+        ThreadedSensor.AddJob(oTask)
     End Sub
 
     Private Sub log_set_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles log_set.Click
         Try
             Dim args As Object() = {CInt(txt_log.Text)}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("SetSleepPeriod", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("SetSleepPeriod", args)
+            ThreadedSensor.AddJob(oTask)
         Catch ex As Exception
             MsgBox("Error. Your log period is not of the required type.")
         End Try
@@ -189,14 +189,14 @@ Public Class K33
         ' The dialog is modal, so the job is queued only after the user dismisses it.
         MsgBox("Warning: This process may take serveral minutes. Please be patient while it completes")
         Dim args As Object() = {chk_debug.Checked}
-        Dim foo As New SensorInterfaceLibrary.TaskAttributes("GetLogs", args)
-        ThreadedSensor.AddJob(foo)
+        Dim oTask As New SensorInterfaceLibrary.TaskAttributes("GetLogs", args)
+        ThreadedSensor.AddJob(oTask)
     End Sub
 
     Private Sub btn_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_clear.Click
         MsgBox("Warning: This process may take serveral minutes. Please be patient while it completes")
-        Dim foo As New SensorInterfaceLibrary.TaskAttributes("ClearLogs", Nothing)
-        ThreadedSensor.AddJob(foo)
+        Dim oTask As New SensorInterfaceLibrary.TaskAttributes("ClearLogs", Nothing)
+        ThreadedSensor.AddJob(oTask)
     End Sub
 
     Private Sub btn_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_save.Click
@@ -211,14 +211,13 @@ Public Class K33
             If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
                 Exit Sub
             End If
-            Dim saveLoc As String = Me.SaveFileDialog1.FileName
             Try
                 ' FileMode.Create overwrites any existing file of that name.
-                Dim foo As New IO.FileStream(saveLoc, IO.FileMode.Create)
-                Dim temp As New IO.StreamWriter(foo)
-                temp.Write(Me.list_logs.SelectedItem.ToCSV)
-                temp.Close()
-                foo.Close()
+                Dim stream As New IO.FileStream(Me.SaveFileDialog1.FileName, IO.FileMode.Create)
+                Dim writer As New IO.StreamWriter(stream)
+                writer.Write(Me.list_logs.SelectedItem.ToCSV)
+                writer.Close()
+                stream.Close()
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
@@ -231,7 +230,7 @@ Public Class K33
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If TypeOf (Me.list_logs.SelectedItem) Is SensorInterfaceLibrary.Log Then
 
-            Dim foo As New GraphTools.GraphForm(Me.list_logs.SelectedItem)
+            Dim graph As New GraphTools.GraphForm(Me.list_logs.SelectedItem)
 
         End If
     End Sub
@@ -264,8 +263,8 @@ Public Class K33
             ' 32767: a CO2 of 32 gives 32000 and is accepted, but 33 gives 33000 and lands in the
             ' Catch. Temperatures are sent in hundredths, so 25.5 becomes 2550.
             Dim args As Object() = {CShort(CDec(Me.txt_co2_high.Text) * 1000), CShort(CDec(Me.txt_temp_high.Text) * 100), CShort(CDec(Me.txt_temp_low.Text) * 100)}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("SetAlarms", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("SetAlarms", args)
+            ThreadedSensor.AddJob(oTask)
         Catch ex As Exception
             MsgBox("Error. Your alarm settings are out of range.")
         End Try
@@ -277,8 +276,8 @@ Public Class K33
 
     Private Sub btn_test_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_test.Click
         Dim args As Object() = {}
-        Dim foo As New SensorInterfaceLibrary.TaskAttributes("TestReading", args)
-        ThreadedSensor.AddJob(foo)
+        Dim oTask As New SensorInterfaceLibrary.TaskAttributes("TestReading", args)
+        ThreadedSensor.AddJob(oTask)
     End Sub
 
     Private Sub pump_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pump_save.Click
@@ -286,8 +285,8 @@ Public Class K33
             ' CByte throws OverflowException outside 0..255, so values such as 300 are reported by
             ' the Catch.
             Dim args As Object() = {Me.pump_enable.Checked, CByte(Me.pump_length.Text)}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("UpdatePump", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("UpdatePump", args)
+            ThreadedSensor.AddJob(oTask)
         Catch ex As Exception
             MsgBox("Error. Please ensure your pump value is between 0 and 255 seconds")
         End Try
@@ -297,8 +296,8 @@ Public Class K33
     Private Sub heart_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles heart_save.Click
         Try
             Dim args As Object() = {Me.heart_enable.Checked, CByte(Me.heart_value.Text)}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("UpdateHeart", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("UpdateHeart", args)
+            ThreadedSensor.AddJob(oTask)
         Catch ex As Exception
             MsgBox("Error. Please ensure your heartbeat value is between 0 and 255 seconds")
         End Try
@@ -306,31 +305,31 @@ Public Class K33
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim foo As SensorInterfaceLibrary.LEDOutput
+        Dim led As SensorInterfaceLibrary.LEDOutput
         ' GShape and SInput are used directly as combo indexes. The item order in led_shape and
         ' led_type must therefore match the LEDOutput numbering.
         Select Case ListBox1.SelectedItem
             Case "LED1"
-                foo = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDOne
+                led = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDOne
             Case "LED2"
-                foo = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDTwo
+                led = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDTwo
             Case "LED3"
-                foo = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDThree
+                led = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDThree
             Case "LED4"
-                foo = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDFour
+                led = DirectCast(ThreadedSensor._SensorInterface, SensorInterfaceLibrary.IK33).LEDFour
         End Select
         ' Any failure here, such as an index outside the combo items, leaves the fields unchanged.
         Try
-            Me.led_shape.SelectedIndex = foo.GShape
-            Me.led_type.SelectedIndex = foo.SInput
-            Me.led_high.Text = foo.HighCO2
-            Me.led_low.Text = foo.LowCO2
+            Me.led_shape.SelectedIndex = led.GShape
+            Me.led_type.SelectedIndex = led.SInput
+            Me.led_high.Text = led.HighCO2
+            Me.led_low.Text = led.LowCO2
             ' RH, Temp and MR limits are kept in hundredths, as Button5_Click sends them.
-            If foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.RH _
-                   Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.Temp _
-                    Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.MixingRatio Then
-                Me.led_high.Text = foo.HighCO2 / 100
-                Me.led_low.Text = foo.LowCO2 / 100
+            If led.SInput = SensorInterfaceLibrary.LEDOutput.Input.RH _
+                   Or led.SInput = SensorInterfaceLibrary.LEDOutput.Input.Temp _
+                    Or led.SInput = SensorInterfaceLibrary.LEDOutput.Input.MixingRatio Then
+                Me.led_high.Text = led.HighCO2 / 100
+                Me.led_low.Text = led.LowCO2 / 100
             End If
         Catch ex As Exception
         End Try
@@ -338,20 +337,20 @@ Public Class K33
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim foo As SensorInterfaceLibrary.LEDOutput
+        Dim led As SensorInterfaceLibrary.LEDOutput
         Dim pos As Integer
         Try
-            foo.LowCO2 = CInt(Me.led_low.Text)
-            foo.HighCO2 = CInt(Me.led_high.Text)
-            foo.GShape = Me.led_shape.SelectedIndex
-            foo.SInput = Me.led_type.SelectedIndex
+            led.LowCO2 = CInt(Me.led_low.Text)
+            led.HighCO2 = CInt(Me.led_high.Text)
+            led.GShape = Me.led_shape.SelectedIndex
+            led.SInput = Me.led_type.SelectedIndex
             ' RH, Temp and MR limits are sent in hundredths (25.5 becomes 2550). CO2 and Ana1 are
             ' sent as entered.
-            If foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.RH _
-                   Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.Temp _
-                    Or foo.SInput = SensorInterfaceLibrary.LEDOutput.Input.MixingRatio Then
-                foo.LowCO2 = CInt(CDec(Me.led_low.Text) * 100)
-                foo.HighCO2 = CInt(CDec(led_high.Text) * 100)
+            If led.SInput = SensorInterfaceLibrary.LEDOutput.Input.RH _
+                   Or led.SInput = SensorInterfaceLibrary.LEDOutput.Input.Temp _
+                    Or led.SInput = SensorInterfaceLibrary.LEDOutput.Input.MixingRatio Then
+                led.LowCO2 = CInt(CDec(Me.led_low.Text) * 100)
+                led.HighCO2 = CInt(CDec(led_high.Text) * 100)
             End If
         Catch ex As Exception
             MsgBox("Error. Plese ensure all your values for LED config are within range.")
@@ -368,7 +367,7 @@ Public Class K33
             Case "LED4"
                 pos = 4
         End Select
-        Dim args As Object() = {pos, foo}
+        Dim args As Object() = {pos, led}
         Dim oTask As New SensorInterfaceLibrary.TaskAttributes("Save_LED", args)
         ThreadedSensor.AddJob(oTask)
 
@@ -415,8 +414,8 @@ Public Class K33
             ' The warm-up is in seconds and must fit a byte (0..255), otherwise the Catch reports
             ' it.
             Dim args As Object() = {CByte(Me.txt_warmup_period.Text)}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("SetWarmUpPeriod", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("SetWarmUpPeriod", args)
+            ThreadedSensor.AddJob(oTask)
         Catch ex As Exception
             MsgBox("Error. Your log period is not of the required type and be between the values 0-255")
         End Try
@@ -426,12 +425,12 @@ Public Class K33
         ' "Air" is sent when the 400ppm source is chosen; any other choice sends "N2".
         If radio_air.Checked = True Then
             Dim args As Object() = {"Air"}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
+            ThreadedSensor.AddJob(oTask)
         Else
             Dim args As Object() = {"N2"}
-            Dim foo As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
-            ThreadedSensor.AddJob(foo)
+            Dim oTask As New SensorInterfaceLibrary.TaskAttributes("Calibrate", args)
+            ThreadedSensor.AddJob(oTask)
         End If
     End Sub
 
@@ -447,7 +446,7 @@ Public Class K33
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' NumericUpDown2 is limited to 0..255, so the conversion always fits.
         Dim args As Object() = {Convert.ToInt32(Me.NumericUpDown2.Value)}
-        Dim foo As New SensorInterfaceLibrary.TaskAttributes("SetI2CAddress", args)
-        ThreadedSensor.AddJob(foo)
+        Dim oTask As New SensorInterfaceLibrary.TaskAttributes("SetI2CAddress", args)
+        ThreadedSensor.AddJob(oTask)
     End Sub
 End Class
