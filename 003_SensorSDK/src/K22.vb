@@ -26,7 +26,7 @@ Public Class K22
 
         ' Only the newest 1200 points are kept, and older ones are dropped as new ones arrive.
         Dim pointList As New RollingPointPairList(1200)
-        Dim curve As LineItem = myPane.AddCurve("CO2", pointList, Color.Blue, SymbolType.Square)
+        myPane.AddCurve("CO2", pointList, Color.Blue, SymbolType.Square)
 
         ' Scale the X-Axis
         myPane.XAxis.Scale.Min = 0
@@ -70,7 +70,7 @@ Public Class K22
         ' Zero is treated as "not yet loaded". The sensor's address is copied in only then, so a
         ' value the user has entered is not overwritten by later polls.
         If NumericUpDown2.Value = 0 Then
-            NumericUpDown2.Value = CDec(ThreadedSensor._SensorInterface.I2CAddress)
+            NumericUpDown2.Value = ThreadedSensor._SensorInterface.I2CAddress
         End If
         lbl_CO2.Text = ThreadedSensor._SensorInterface.CO2
         lbl_status.Text = ThreadedSensor._SensorInterface.ErrorCode
@@ -114,9 +114,8 @@ Public Class K22
                 Try
                     Dim wClient As New WebClient()
                     wClient.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
-                    Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
                     ' The body is form-encoded, for example "val=412".
-                    Dim put As Byte() = enc.GetBytes("val=" & Value)
+                    Dim put As Byte() = System.Text.Encoding.ASCII.GetBytes("val=" & Value)
                     ' The post runs in the background, so a slow server does not hold up the form.
                     wClient.UploadDataAsync(New Uri(txt_url.Text), "POST", put)
                 Catch ex As Exception
@@ -140,9 +139,8 @@ Public Class K22
         gph_co2.Invalidate()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_browse.Click
-        Dim dialog As System.Windows.Forms.SaveFileDialog = _
-New System.Windows.Forms.SaveFileDialog
+    Private Sub btn_browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_browse.Click
+        Dim dialog As New System.Windows.Forms.SaveFileDialog
         dialog.AddExtension = True
         dialog.Filter = "Comma Separated Value (*.csv)|*.csv"
         dialog.DefaultExt = ".csv"
@@ -153,7 +151,7 @@ New System.Windows.Forms.SaveFileDialog
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_datalog_start.Click
+    Private Sub btn_datalog_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_datalog_start.Click
         If writelog = False Then
             If Not txt_file_path.Text = "" Then
                 ' The file is opened in append mode, so each start adds a new header block to an
