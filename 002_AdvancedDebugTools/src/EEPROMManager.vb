@@ -36,7 +36,6 @@ Public Class EEPROMManager
                     ResponseCfg = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(6, CommonInterface.Location.EEPROM, 2)
                 End While
                 sr.WriteLine(ByteToHex(ResponseCfg.Bytes))
-                ptr = 80
                 For ptr = 80 To 128 Step 16
                     Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
                     tries = 0
@@ -52,14 +51,14 @@ Public Class EEPROMManager
                     sr.WriteLine(ByteToHex(response.Bytes))
                 Next
             Else
-                For Ptr = 0 To 528 Step 16
+                For ptr = 0 To 528 Step 16
                     'Read it values
                     Dim response As Response = New Response(Response.ECode.Timeout, Nothing)
                     Dim tries As Integer = 0
                     While response.Code <> Response.ECode.Success
                         If tries = MaxTries Then Throw New TimeoutException()
                         tries += 1
-                        response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(Ptr, CommonInterface.Location.EEPROM, 0)
+                        response = My.Forms.Start.InterfaceScreen.ActualInterface.GetData(ptr, CommonInterface.Location.EEPROM, 0)
                     End While
                     sr.WriteLine(ByteToHex(response.Bytes))
                 Next
@@ -83,7 +82,7 @@ Public Class EEPROMManager
             'divided by 2 (Hex is 2 characters in length)
             Dim comBuffer(ConvMessage.Length / 2 - 1) As Byte
             For i = 0 To ConvMessage.Length - 1 Step 2
-                comBuffer(i / 2) = CByte(Convert.ToByte(ConvMessage.Substring(i, 2), 16))
+                comBuffer(i / 2) = Convert.ToByte(ConvMessage.Substring(i, 2), 16)
             Next
 
             Return comBuffer
